@@ -1,0 +1,49 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Cartridge_Manipulator
+Imports Xunit
+
+Public Class JobTests
+    Private ReadOnly form As Form1 = Global.Cartridge_Manipulator.My.MyProject.Forms.Form1
+
+    ' A new folder holding the given files, each of the given size.
+    Private Shared Function Folder(ParamArray files As Object()) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "rom dir")
+        Directory.CreateDirectory(dir)
+        For i As Integer = 0 To files.Length - 1 Step 2
+            File.WriteAllBytes(Path.Combine(dir, files(i)), New Byte(files(i + 1) - 1) {})
+        Next
+        Return dir
+    End Function
+
+    Private Shared Function Listed(list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " " & i.SubItems(1).Text & " " & i.SubItems(2).Text).OrderBy(Function(s) s).ToArray()
+    End Function
+
+    Private Shared ReadOnly Roms As Object() = {"a.bin", 1000, "B.BIN", 300, "c.Bin", 5, "d.bIn", 1, "readme.txt", 2}
+    Private Shared ReadOnly RomsListed As String() = {"a.bin .bin 1000", "B.BIN .BIN 300", "c.Bin .Bin 5"}
+
+    <Fact>
+    Public Sub StartShowsSplashThenKeepsRunning()
+        Dim program As Process = Process.Start("mono", """" & Path.Combine(AppContext.BaseDirectory, "CartridgeManipulator.exe") & """")
+        Try
+            Assert.False(program.WaitForExit(6000))
+        Finally
+            If Not program.HasExited Then Process.GetProcessById(program.Id).Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RefreshListsRomFolder()
+        form.txtsdir.Text = Folder(Roms)
+        Module1.Refresh()
+        Assert.Equal(RomsListed, Listed(form.ListView1))
+    End Sub
+
+    <Fact>
+    Public Sub Refresh2ListsPadFolder()
+        form.txtpaddir.Text = Folder(Roms)
+        Module1.Refresh2()
+        Assert.Equal(RomsListed, Listed(form.ListView2))
+    End Sub
+End Class
