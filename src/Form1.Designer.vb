@@ -88,6 +88,7 @@ Partial Class Form1
         '
         'cmbpad
         '
+        Me.cmbpad.Items.AddRange(New Object() {"pad32k", "pad64k"})
         Me.cmbpad.Location = New System.Drawing.Point(12, 386)
         Me.cmbpad.Name = "cmbpad"
         Me.cmbpad.Size = New System.Drawing.Size(150, 21)

@@ -46,4 +46,39 @@ Public Class JobTests
         Module1.Refresh2()
         Assert.Equal(RomsListed, Listed(form.ListView2))
     End Sub
+
+    <Theory>
+    <InlineData(DialogResult.Yes, "a.bin .bin 32768")>
+    <InlineData(DialogResult.No, "a.bin .bin 1000")>
+    Public Sub PadfileAsksThenPadsSelectedFile(answer As DialogResult, expected As String)
+        form.txtpaddir.Text = Folder("a.bin", 1000)
+        Module1.Refresh2()
+        form.ListView2.Items(0).Focused = True
+        form.cmbpad.SelectedIndex = 0
+        Dim answerer As New Timer With {.Interval = 300}
+        AddHandler answerer.Tick, Sub()
+                                      Dim question As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot form)
+                                      If question IsNot Nothing Then answerer.Stop() : question.DialogResult = answer
+                                  End Sub
+        answerer.Start()
+        Module1.padfile()
+        Assert.Equal({expected}, Listed(form.ListView2))
+    End Sub
+
+    <Fact>
+    Public Sub RunCommandComRunsScriptThroughCmd()
+        Dim rom As String = Path.Combine(Folder("b.bin", 40000), "b.bin")
+        MyUtilities.RunCommandCom("pad64k.bat", """" & rom & """", False)
+        For i As Integer = 1 To 50
+            If FileLen(rom) = 65536 Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.Equal(65536, FileLen(rom))
+    End Sub
+
+    <Fact>
+    Public Sub GetShortPathFileGivesBackThePath()
+        Dim rom As String = Path.Combine(Folder("a.bin", 1), "a.bin")
+        Assert.Equal(rom, Module1.GetShortPathFile(rom))
+    End Sub
 End Class
