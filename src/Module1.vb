@@ -28,7 +28,8 @@ Module Module1
         Dim lvi As ListViewItem
         Dim files As FileInfo()
 
-        ' GetFiles lists only the top level of the folder typed in txtsdir.
+        ' GetFiles lists only the top level of the folder typed in txtsdir; a missing folder lists nothing.
+        If Not Directory.Exists(Form1.txtsdir.Text) Then Exit Sub
         di = New DirectoryInfo(Form1.txtsdir.Text)
         files = di.GetFiles()
         For Each fi In files
@@ -61,6 +62,7 @@ Module Module1
         Dim lvi As ListViewItem
         Dim files As FileInfo()
 
+        If Not Directory.Exists(Form1.txtpaddir.Text) Then Exit Sub
         di = New DirectoryInfo(Form1.txtpaddir.Text)
         files = di.GetFiles()
         For Each fi In files
@@ -88,7 +90,8 @@ Module Module1
 
 
 
-        ' Needs a focused item in ListView2; column 0 holds the file name.
+        ' Pads nothing without a focused item in ListView2; column 0 holds the file name.
+        If Form1.ListView2.FocusedItem Is Nothing Then Exit Sub
         selectfl = Form1.ListView2.FocusedItem.SubItems(0).Text
         batfl = Form1.cmbpad.Text + ".bat"
         ' Quoting keeps a path with spaces as one argument to the script.
@@ -118,9 +121,14 @@ Module Module1
             myprocess.Start()
 
             Form1.lblpading.Visible = True
+            Application.DoEvents()
 
-            ' Waits so that Refresh2 lists the sizes after padding.
+            ' Reads the script's output, so that it never blocks on a full pipe, and waits so that
+            ' Refresh2 lists the sizes after padding.
+            myprocess.StandardOutput.ReadToEnd()
             myprocess.WaitForExit()
+            Form1.lblpading.Visible = False
+            myprocess.Dispose()
 
         End If
         Refresh2()
@@ -136,11 +144,15 @@ Module Module1
 
         Dim lngPath As Integer
         Dim strShortPath As String
-        ' A short path is never longer than the long one. A 40-character path gets a 41-character
-        ' buffer, the extra slot for the terminator.
+        ' A 40-character path gets a 41-character buffer, the extra slot for the terminator. A short
+        ' path can be longer (a.html is A~1.HTM): then the API returns the size it needs, and is asked again.
         lngPath = Len(longpath) + 1
         strShortPath = New String(Chr(0), lngPath)
-        GetShortPathNameA(longpath, strShortPath, lngPath)
+        lngPath = GetShortPathNameA(longpath, strShortPath, lngPath)
+        If lngPath > Len(strShortPath) Then
+            strShortPath = New String(Chr(0), lngPath)
+            GetShortPathNameA(longpath, strShortPath, lngPath)
+        End If
         Return strShortPath.Substring(0, strShortPath.IndexOf(Chr(0)))
     End Function
 

@@ -38,6 +38,9 @@ Public Class JobTests
         form.txtsdir.Text = Folder(Roms)
         Module1.Refresh()
         Assert.Equal(RomsListed, Listed(form.ListView1))
+        form.txtsdir.Text &= " missing"
+        Module1.Refresh()
+        Assert.Empty(form.ListView1.Items)
     End Sub
 
     <Fact>
@@ -45,16 +48,27 @@ Public Class JobTests
         form.txtpaddir.Text = Folder(Roms)
         Module1.Refresh2()
         Assert.Equal(RomsListed, Listed(form.ListView2))
+        form.txtpaddir.Text &= " missing"
+        Module1.Refresh2()
+        Assert.Empty(form.ListView2.Items)
     End Sub
 
     <Theory>
-    <InlineData(DialogResult.Yes, "a.bin .bin 32768")>
-    <InlineData(DialogResult.No, "a.bin .bin 1000")>
-    Public Sub PadfileAsksThenPadsSelectedFile(answer As DialogResult, expected As String)
+    <InlineData(DialogResult.Yes, True, "pad32k", "a.bin .bin 32768")>
+    <InlineData(DialogResult.No, True, "pad32k", "a.bin .bin 1000")>
+    <InlineData(DialogResult.Yes, False, "pad32k", "a.bin .bin 1000")>
+    <InlineData(DialogResult.Yes, True, "noisy", "a.bin .bin 32768")>
+    Public Sub PadfileAsksThenPadsSelectedFile(answer As DialogResult, focus As Boolean, script As String, expected As String)
         form.txtpaddir.Text = Folder("a.bin", 1000)
         Module1.Refresh2()
-        form.ListView2.Items(0).Focused = True
-        form.cmbpad.SelectedIndex = 0
+        form.ListView2.Items(0).Focused = focus
+        form.cmbpad.Text = script
+        If script = "noisy" Then
+            ' A pad script whose output overfills the pipe before it pads; it gives up after 10 s unread.
+            form.cmbpad.Text = Path.Combine(Path.GetDirectoryName(form.txtpaddir.Text), script)
+            File.WriteAllText(form.cmbpad.Text & ".bat", "timeout 10 head -c 100000 /dev/zero && pad32k.bat ""$1""")
+            Process.Start("chmod", "+x " & form.cmbpad.Text & ".bat").WaitForExit()
+        End If
         Dim answerer As New Timer With {.Interval = 300}
         AddHandler answerer.Tick, Sub()
                                       Dim question As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot form)
@@ -62,6 +76,7 @@ Public Class JobTests
                                   End Sub
         answerer.Start()
         Module1.padfile()
+        answerer.Stop()
         Assert.Equal({expected}, Listed(form.ListView2))
     End Sub
 
