@@ -121,6 +121,7 @@ Module Module1
             myprocess.Start()
 
             Form1.lblpading.Visible = True
+            ' Paints the label before the wait holds up the window.
             Application.DoEvents()
 
             ' Reads the script's output, so that it never blocks on a full pipe, and waits so that
