@@ -83,7 +83,6 @@ Module Module1
     Public Sub padfile()
         Dim padyn As Boolean
         Dim psize As Integer
-        Dim press As Boolean
 
         Dim myprocess As New Process()
         Dim selectfl, batfl, nstring As String
@@ -96,7 +95,6 @@ Module Module1
         batfl = Form1.cmbpad.Text + ".bat"
         ' Quoting keeps a path with spaces as one argument to the script.
         nstring = " """ + Form1.txtpaddir.Text + "\" + selectfl + """"
-        press = True
         psize = MsgBox("PAD Selected File?", MsgBoxStyle.YesNo)
         If psize = MsgBoxResult.Yes Then
 
