@@ -82,7 +82,7 @@ Module Module1
 
     Public Sub padfile()
         Dim padyn As Boolean
-        Dim psize As Integer
+        Dim answer As Integer
 
         Dim myprocess As New Process()
         Dim selectfl, batfl, nstring As String
@@ -95,8 +95,8 @@ Module Module1
         batfl = Form1.cmbpad.Text + ".bat"
         ' Quoting keeps a path with spaces as one argument to the script.
         nstring = " """ + Form1.txtpaddir.Text + "\" + selectfl + """"
-        psize = MsgBox("PAD Selected File?", MsgBoxStyle.YesNo)
-        If psize = MsgBoxResult.Yes Then
+        answer = MsgBox("PAD Selected File?", MsgBoxStyle.YesNo)
+        If answer = MsgBoxResult.Yes Then
 
             padyn = True
 
